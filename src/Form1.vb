@@ -1,7 +1,7 @@
 Public Class Form1
     ''' <summary>
     ''' m holds the whole picture. g draws into it, and Button2 only copies m when it paints, so new
-    ''' drawing shows at Button2's next repaint.
+    ''' drawing shows once Button2 repaints; Button5 invalidates it after drawing the next question.
     ''' </summary>
     Dim m As Bitmap
     Dim g As Graphics
@@ -18,7 +18,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The bitmap matches Button2's client area (450 by 450 in the designer), which the frame
         ' and every pixel constant below assume.
-        m = New Bitmap(Button2.ClientRectangle.Width, Button2.ClientRectangle.Height, Imaging.PixelFormat.Format24bppRgb)
+        m = New Bitmap(Button2.ClientRectangle.Width, Button2.ClientRectangle.Height, Imaging.PixelFormat.Format32bppRgb)
         z = 0
         g = Graphics.FromImage(m)
         g.Clear(Color.White)
@@ -280,6 +280,7 @@ Public Class Form1
             TextBox2.Text = Str(y)
             Button4.Enabled = False
         End If
+        Button2.Invalidate()
     End Sub
 
     Private Sub stiranie()

@@ -40,4 +40,13 @@ Namespace My
             End Get
         End Property
     End Class
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As Global.Sistema_koordinat.My.MySettings
+            Get
+                Return Global.Sistema_koordinat.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
