@@ -102,9 +102,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Button2.Paint
-        Dim h As Graphics
-        h = e.Graphics
-        h.DrawImage(m, 0, 0, m.Width, m.Height)
+        e.Graphics.DrawImage(m, 0, 0, m.Width, m.Height)
     End Sub
     Private Sub Gener()
         Dim r As Single
